@@ -6,6 +6,7 @@ Imports Telerik.Web.UI
 Namespace ASP
 Partial Public Class passwords_handshake_default_aspx
     Inherits Global.passwords_handshake_default
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
