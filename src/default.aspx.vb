@@ -392,10 +392,8 @@ Partial Public Class passwords_handshake_default_aspx
         ctrl.ID = "ButtonPanel"
         Dim startButton, postponeBtn, approveBtn, declineBtn As RadButton
         Dim parser As IParserAccessor
-        Dim size As New Unit(100.0, UnitType.Percentage)
-        ctrl.Width = size
-        size = New Unit(100.0, UnitType.Percentage)
-        ctrl.Height = size
+        ctrl.Width = New Unit(100.0, UnitType.Percentage)
+        ctrl.Height = New Unit(100.0, UnitType.Percentage)
         ' The 85px left padding plus the four column widths (87 + 130 + 75 + 70 = 362px) give a
         ' button row 447px wide.
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "padding-left: 85px;")
@@ -428,10 +426,8 @@ Partial Public Class passwords_handshake_default_aspx
         Dim codeBlock As RadCodeBlock
         Dim buttons As RadAjaxPanel
         Dim parser As IParserAccessor
-        Dim size As New Unit(100.0, UnitType.Percentage)
-        ctrl.Width = size
-        size = New Unit(100.0, UnitType.Percentage)
-        ctrl.Height = size
+        ctrl.Width = New Unit(100.0, UnitType.Percentage)
+        ctrl.Height = New Unit(100.0, UnitType.Percentage)
         ctrl.CssClass = "mainPanel"
         parser = ctrl
         ' This resource slice opens the countdown markup, which the Days, Hours, Minutes and
