@@ -166,8 +166,7 @@ Partial Public Class passwords_handshake_default_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control6(ByVal __ctrl As AjaxUpdatedControlsCollection)
-        Dim updated As AjaxUpdatedControl = __BuildControl__control7()
-        __ctrl.Add(updated)
+        __ctrl.Add(__BuildControl__control7())
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -187,8 +186,7 @@ Partial Public Class passwords_handshake_default_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control9(ByVal __ctrl As AjaxUpdatedControlsCollection)
-        Dim updated As AjaxUpdatedControl = __BuildControl__control10()
-        __ctrl.Add(updated)
+        __ctrl.Add(__BuildControl__control10())
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -208,8 +206,7 @@ Partial Public Class passwords_handshake_default_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control12(ByVal __ctrl As AjaxUpdatedControlsCollection)
-        Dim updated As AjaxUpdatedControl = __BuildControl__control13()
-        __ctrl.Add(updated)
+        __ctrl.Add(__BuildControl__control13())
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -229,8 +226,7 @@ Partial Public Class passwords_handshake_default_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control15(ByVal __ctrl As AjaxUpdatedControlsCollection)
-        Dim updated As AjaxUpdatedControl = __BuildControl__control16()
-        __ctrl.Add(updated)
+        __ctrl.Add(__BuildControl__control16())
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
