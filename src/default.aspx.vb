@@ -387,13 +387,12 @@ Partial Public Class passwords_handshake_default_aspx
         ctrl.ApplyStyleSheetSkin(Me)
         ctrl.ID = "ButtonPanel"
         Dim startButton, postponeBtn, approveBtn, declineBtn As RadButton
-        Dim parser As IParserAccessor
         ctrl.Width = New Unit(100.0, UnitType.Percentage)
         ctrl.Height = New Unit(100.0, UnitType.Percentage)
         ' The 85px left padding plus the four column widths (87 + 130 + 75 + 70 = 362px) give a
         ' button row 447px wide.
         CType(ctrl, IAttributeAccessor).SetAttribute("style", "padding-left: 85px;")
-        parser = ctrl
+        Dim parser As IParserAccessor = ctrl
         ' Each button sits in a fixed-width floated div. Longer button text needs a wider div, or
         ' the row wraps.
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                    <div style=""float: left;"">" & vbCrLf & "                        <div style=""width: 87px; float: left;"">" & vbCrLf & "                            "))
@@ -421,11 +420,10 @@ Partial Public Class passwords_handshake_default_aspx
         Dim dayDiv, hourDiv, minDiv, secDiv As HtmlGenericControl
         Dim codeBlock As RadCodeBlock
         Dim buttons As RadAjaxPanel
-        Dim parser As IParserAccessor
         ctrl.Width = New Unit(100.0, UnitType.Percentage)
         ctrl.Height = New Unit(100.0, UnitType.Percentage)
         ctrl.CssClass = "mainPanel"
-        parser = ctrl
+        Dim parser As IParserAccessor = ctrl
         ' This resource slice opens the countdown markup, which the Days, Hours, Minutes and
         ' Seconds cells below continue and close.
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(10204, 527, True))
@@ -570,11 +568,10 @@ Partial Public Class passwords_handshake_default_aspx
         form1 = ctrl
         ctrl.ID = "form1"
         Dim timerExpired As HtmlAnchor
-        Dim userName, securityGroupID, securityGroupName, permission, accessExpiresAt, accessExpiresOnPasswordChange As TextBox
         Dim scriptManager As RadScriptManager
         Dim ajaxManager As RadAjaxManager
         Dim mainPanelCtrl As RadAjaxPanel
-        Dim passwordListID, passwordList, passwordID, titleBox, userID As TextBox
+        Dim passwordListID, passwordList, passwordID, titleBox, userID, userName, securityGroupID, securityGroupName, permission, accessExpiresAt, accessExpiresOnPasswordChange As TextBox
         Dim parser As IParserAccessor = ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         timerExpired = __BuildControlTimerExpiredButton()
