@@ -1,9 +1,3 @@
-Imports System.IO
-Imports System.Text
-Imports System.Web
-Imports System.Web.Hosting
-Imports System.Web.SessionState
-
 ''' <summary>
 ''' Runs the page through its own ProcessRequest inside an in-process ASP.NET host, on a temporary
 ''' site made of src/web.config and a bin/ with the built DLLs.

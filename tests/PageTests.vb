@@ -1,7 +1,3 @@
-Imports System.Text.RegularExpressions
-Imports System.Web
-Imports Xunit
-
 Public Class PageTests
     Private ReadOnly _host As PageHost = PageHost.Current
 

@@ -1,6 +1,5 @@
 ' Stand-in for the vendor's Telerik.Web.UI library: the AJAX settings that RadAjaxManager holds. With
 ' no partial AJAX updates they are kept, not acted on.
-Imports System.Collections.ObjectModel
 
 Public Class AjaxSettingsCollection
     Inherits Collection(Of AjaxSetting)

@@ -1,8 +1,6 @@
 ' Stand-in for the vendor's Telerik.Web.UI library, which no package registry serves. It holds only
 ' the members the handshake page calls and hands the work on to System.Web's own controls. It makes
 ' no partial AJAX updates: a button posts the whole page back.
-Imports System.Web.UI
-Imports System.Web.UI.WebControls
 
 ''' <summary>A plain control. The page gives it its render method.</summary>
 Public Class RadCodeBlock
